@@ -73,7 +73,7 @@ Public Class MainWindow
             Catch NODNS As NoDnsServersException
                 ResultView.Rows.Add(Domain.Trim, "Error: No DNS Server Found to Process Request")
             Catch ex As Exception
-                MsgBox("An unknown exception has occured")
+                ResultView.Rows.Add(Domain.Trim, "Error: " & ex.Message)
             End Try
         Next Domain
         Me.Cursor = Cursors.Arrow
@@ -104,7 +104,7 @@ Public Class MainWindow
             Catch NODNS As NoDnsServersException
                 ResultView.Rows.Add(Domain.Trim, "Error: No DNS Server Found to Process Request")
             Catch ex As Exception
-                MsgBox("An unknown exception has occured")
+                ResultView.Rows.Add(Domain.Trim, "Error: " & ex.Message)
             End Try
         Next Domain
 

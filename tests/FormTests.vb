@@ -56,6 +56,9 @@ Public Class MainWindowTests
                       "two.dnscheck.test: 192.0.2.1",
                       "two.dnscheck.test: 192.0.2.2"},
                      Run("A", "two.dnscheck.test", "none.dnscheck.test", "mx.dnscheck.test", "example.com"))
+        ' A failure outside the listed DNS errors still gets a row, with its detail.
+        Dim TooLong As String = New String("a"c, 64) & ".dnscheck.test"
+        Assert.StartsWith(TooLong & ": Error: Label '1' is longer than 63 bytes.", Run("A", TooLong).Single)
     End Sub
 
     <Fact>
