@@ -93,7 +93,7 @@ Public Class MainWindow
                 For Each mxh As MXHost In LookupMX(Domain.Trim)
                     ' Shows the preference before the host, e.g. preference 10 and host
                     ' mail.example.com become "10: mail.example.com".
-                    ResultView.Rows.Add(Domain.Trim, CStr(mxh.Preference) & ": " & mxh.HostName)
+                    ResultView.Rows.Add(Domain.Trim, mxh.Preference & ": " & mxh.HostName)
                 Next mxh
             Catch NXE As NXDomainException
                 ResultView.Rows.Add(Domain.Trim, "Error: Domain Does Not Exist")
